@@ -71,18 +71,18 @@ Partial Public Class frmRWSetting
 
     Private m_Player1 As System.Media.SoundPlayer
 
-    Private m_ItemConfig() As ItemConfig.ItemConfig
-    Private m_ItemSelect() As RadioButton
+    Private m_ItemConfig(9) As ItemConfig.ItemConfig
+    Private m_ItemSelect(10) As RadioButton
 
     ''' <summary>
-    ''' Two-dimensional, and Nothing until ReDim gives both bounds.
+    ''' Rows are items 0 to 9. Column 0 is the zero-based start byte and column 1 is the byte count.
     ''' </summary>
-    Private m_Map(,) As Integer
-    Private m_Code() As Byte
-    Private m_BlockData() As String
+    Private m_Map(9, 1) As Integer
+    Private m_Code(7) As Byte
+    Private m_BlockData(27) As String
     Private m_Error As Integer
 
-    Private strNumbers As String
+    Private strNumbers As String = "①②③④⑤⑥⑦⑧⑨⑩"
 
     Private Const APP_NAME As String = "TF-AMI2450 Setting Tool"
 

@@ -1,0 +1,20 @@
+#!/bin/bash
+# Builds everything: the native stand-ins, the solution, and places libkernel32.so beside each exe.
+# "./build.sh test" then runs the tests under Xvfb's $DISPLAY.
+set -e
+root=$(cd "$(dirname "$0")" && pwd)
+cd "$root"
+mkdir -p stubs/bin
+gcc -shared -fPIC -O2 -Wall -o stubs/bin/libkernel32.so stubs/kernel32/kernel32.c
+gcc -shared -fPIC -O2 -Wall -o stubs/bin/libserialshim.so stubs/serialshim/serialshim.c -ldl
+dotnet build ReaderSetting.slnx -nologo -v q
+for exe in 002_ReaderSetting/src/bin/Debug/net48 002_ReaderSetting/RWSetting/bin/Debug/net48 tests/bin/Debug/net48; do
+    [ -d "$exe" ] && cp stubs/bin/libkernel32.so "$exe/"
+done
+if [ "$1" = test ]; then
+    cd tests/bin/Debug/net48
+    # The tests' own registry, so that no unit left over elsewhere is listed.
+    export MONO_REGISTRY_PATH="$PWD/registry"
+    rm -rf "$MONO_REGISTRY_PATH"
+    LD_PRELOAD="$root/stubs/bin/libserialshim.so" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" ReaderSetting.Tests.dll -parallel none
+fi
