@@ -509,10 +509,9 @@ Partial Public Class frmHID
         For Pos = 0 To 3
             If m_ItemSelect(Pos).Enabled Then
                 Index = Pos
+                DispMap(1, Index)
             End If
-            DispMap(1, Index)
         Next
-        DispMap(1, Index)
         gridMap.ResumeLayout()
 
     End Sub

@@ -622,8 +622,8 @@ Partial Public Class frmHID
         Else
             m_ItemSelect(4).Checked = True
         End If
-        ' These are ASCII codes: 0 none, 32 space, 44 comma, 9 tab, 13 CR. Any other byte shows as
-        ' index 0, and the terminator below uses the same table.
+        ' These are ASCII codes: 0 none, 32 space, 44 comma, 9 tab, 13 CR, 59 semicolon. Any other
+        ' byte shows as index 0, and the terminator below uses the same table without the semicolon.
         Select Case bData2
             Case 0
                 cmbDelimit.SelectedIndex = 0
@@ -635,6 +635,8 @@ Partial Public Class frmHID
                 cmbDelimit.SelectedIndex = 3
             Case 13
                 cmbDelimit.SelectedIndex = 4
+            Case 59
+                cmbDelimit.SelectedIndex = 5
             Case Else
                 cmbDelimit.SelectedIndex = 0
         End Select

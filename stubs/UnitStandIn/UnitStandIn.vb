@@ -88,7 +88,7 @@ Module UnitStandIn
 
             Dim data(head(2) - 1) As Byte
             Array.Copy(body, data, data.Length)
-            Dim sum As Integer = STX + head(0) + head(1) + head(2) + ETX + data.Sum(Function(x) CInt(x))
+            Dim sum As Integer = STX + ETX + head.Sum(Function(x) CInt(x)) + data.Sum(Function(x) CInt(x))
             Dim reply As Byte() = Nothing
             If body(data.Length) = ETX AndAlso body(data.Length + 1) = (sum And &HFF) AndAlso body(data.Length + 2) = CR Then
                 reply = Answer(head(1), data)
