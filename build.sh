@@ -17,7 +17,7 @@ if [ "$1" = test ]; then
     export MONO_REGISTRY_PATH="$PWD/registry"
     rm -rf "$MONO_REGISTRY_PATH"
     set +e
-    LD_PRELOAD="$root/stubs/bin/libserialshim.so" mono xunit.console.exe ReaderSetting.Tests.dll -noshadow -parallel none | tee xunit.log
+    LD_PRELOAD="$root/stubs/bin/libserialshim.so" timeout 1200 mono xunit.console.exe ReaderSetting.Tests.dll -noshadow -parallel none | tee xunit.log
     status=${PIPESTATUS[0]}
     sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "$((\1-\2-\3-\4)) passed, $((\2+\3)) failed, \4 skipped"/p' xunit.log | bash
     exit $status

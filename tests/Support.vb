@@ -24,6 +24,7 @@ Public Class Unit
                                          " tags.txt " & version & " 131125 " & model & " 04D8 F101""")
         info.UseShellExecute = False
         info.RedirectStandardError = True
+        info.RedirectStandardOutput = True
         m_Socat = Process.Start(info)
         AddHandler m_Socat.ErrorDataReceived, Sub(s, e)
                                                   SyncLock m_Log
@@ -68,7 +69,7 @@ Public Module UI
     ''' <summary>Creates and shows the main window of program exe, as its start does.</summary>
     Public Function Open(ByVal exe As String, ByVal form As String) As Form
         Dim f As Form = CType(Activator.CreateInstance(Assembly.LoadFrom(exe).GetType("ReaderSetting." & form)), Form)
-        f.Show()
+        Assert.Empty(Messages(Sub() f.Show()))
         Pump(100)
         Return f
     End Function

@@ -318,16 +318,18 @@ Partial Public Class frmRWSetting
                 End If
             End If
             numUIDPos.Value = CType(fl, Decimal)
+            ' With UID output off the length byte is 0, below the box's minimum.
+            If mo < numUIDBytes.Minimum Then mo = CByte(numUIDBytes.Minimum)
             numUIDBytes.Value = CType(mo, Decimal)
             i = i + 1
             uid = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
             nw = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
             fl = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
             mo = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
-            If uid = 0 Then
-                cmbFeliCa.SelectedIndex = 0
-            Else
-                cmbFeliCa.SelectedIndex = uid
+            ' Block 1 told whether FeliCa is read; this byte is the output order, the list index
+            ' less one, as EditBlockData writes it.
+            If cmbFeliCa.SelectedIndex > 0 Then
+                cmbFeliCa.SelectedIndex = uid + 1
             End If
             cmbBaudRate.SelectedIndex = nw
             cmbFlow.SelectedIndex = (fl And &HC0) >> 6

@@ -46,12 +46,13 @@ Module UnitStandIn
         End Using
         If args(1).ToLower() = "serial" Then SwitchingKeyboardSerial.SwitchKeyboardToSerial(hidPath)
         Log("START " & port & " " & args(1))
-        ' socat passes SIGTERM on to the stand-in when it stops.
+        ' socat passes SIGTERM on to the stand-in when it stops. _exit, because Environment.Exit
+        ' may wait for ever on the main thread's read.
         Dim signals() As UnixSignal = {New UnixSignal(Signum.SIGTERM), New UnixSignal(Signum.SIGINT)}
         Dim watcher As New Threading.Thread(Sub()
                                                 UnixSignal.WaitAny(signals)
                                                 Unplug(port)
-                                                Environment.Exit(0)
+                                                Syscall._exit(0)
                                             End Sub)
         watcher.IsBackground = True
         watcher.Start()
@@ -90,11 +91,16 @@ Module UnitStandIn
             Array.Copy(body, data, data.Length)
             Dim sum As Integer = STX + ETX + head.Sum(Function(x) CInt(x)) + data.Sum(Function(x) CInt(x))
             Dim reply As Byte() = Nothing
-            If body(data.Length) = ETX AndAlso body(data.Length + 1) = (sum And &HFF) AndAlso body(data.Length + 2) = CR Then
-                reply = Answer(head(1), data)
-            Else
-                Log("MALFORMED")
-            End If
+            Try
+                If body(data.Length) = ETX AndAlso body(data.Length + 1) = (sum And &HFF) AndAlso body(data.Length + 2) = CR Then
+                    reply = Answer(head(1), data)
+                Else
+                    Log("MALFORMED")
+                End If
+            Catch ex As Exception
+                ' A command too short for what it asks is refused like a malformed frame.
+                Log("MALFORMED " & ex.Message)
+            End Try
             Dim frame As Byte() = MakeFrame(head(0), If(reply Is Nothing, NAK, ACK), If(reply, New Byte() {}))
             output.Write(frame, 0, frame.Length)
             output.Flush()
