@@ -15,6 +15,7 @@ if [ "$1" = test ]; then
     cd tests/bin/Debug/net48
     # The tests' own registry, so that no unit left over elsewhere is listed.
     export MONO_REGISTRY_PATH="$PWD/registry"
+    [ -e /dev/snd ] || export ALSA_CONFIG_PATH="$root/stubs/alsa/asound.conf"
     rm -rf "$MONO_REGISTRY_PATH"
     set +e
     LD_PRELOAD="$root/stubs/bin/libserialshim.so" timeout 1200 mono xunit.console.exe ReaderSetting.Tests.dll -noshadow -parallel none | tee xunit.log

@@ -19,4 +19,5 @@ socat PTY,link=COM3,raw,echo=0 EXEC:"mono $root/stubs/UnitStandIn/bin/Debug/net4
 unit=$!
 trap 'kill $unit 2>/dev/null' EXIT
 until grep -q START unit.log 2>/dev/null; do sleep 0.1; done
+[ -e /dev/snd ] || export ALSA_CONFIG_PATH="$root/stubs/alsa/asound.conf"
 LD_PRELOAD="$root/stubs/bin/libserialshim.so" mono "$exe" "$@"

@@ -142,12 +142,11 @@ Public Class HidScreenTests
         File.Delete(chosen)
         C(Of NumericUpDown)("numItemCount").Value = 3
         ShowMaintenance()
-        C(Of TabControl)("tabFunc").SelectedTab = C(Of TabPage)("tpMainte")
-        Messages(Sub() C(Of Button)("btnSaveINI").PerformClick(), C(Of SaveFileDialog)("dlgSaveFile"), chosen)
+        Click("btnSaveINI", C(Of SaveFileDialog)("dlgSaveFile"), chosen)
         Assert.Contains("BLK02=03", File.ReadAllText(chosen))
 
         C(Of NumericUpDown)("numItemCount").Value = 1
-        Messages(Sub() C(Of Button)("btnLoadINI").PerformClick(), C(Of OpenFileDialog)("dlgLoadFile"), chosen)
+        Click("btnLoadINI", C(Of OpenFileDialog)("dlgLoadFile"), chosen)
         Assert.Equal(3D, C(Of NumericUpDown)("numItemCount").Value)
     End Sub
 

@@ -137,6 +137,8 @@ Public Class RWScreenTests
     Public Sub StartWritesTheSettingBlocksToATagAndSetsItsDsfid()
         StartRW()
         C(Of NumericUpDown)("numCheckUID").Value = 7
+        C(Of CheckBox)("chkSound").Checked = True
+        ' btnStart is hidden on this screen: its Click handler is run as the button would run it.
         Messages(Sub() Run(Form, "btnStart_Click", Form, EventArgs.Empty))
         WaitUntil(Function() C(Of Control)("txtMessage").Text = "書き込み完了しました")
         WaitUntil(Function() C(Of Button)("btnEnd").Enabled)

@@ -167,14 +167,15 @@ Public MustInherit Class ScreenTest
     End Function
 
     ''' <summary>Clicks the button as a user does: its tab first, then the button itself.</summary>
-    Protected Function Click(ByVal button As String) As List(Of String)
+    Protected Function Click(ByVal button As String, Optional ByVal dialog As FileDialog = Nothing,
+                             Optional ByVal fileName As String = Nothing) As List(Of String)
         Dim b As Button = C(Of Button)(button)
         Dim parent As Control = b.Parent
         Do While parent IsNot Nothing
             If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
             parent = parent.Parent
         Loop
-        Return Messages(Sub() b.PerformClick())
+        Return Messages(Sub() b.PerformClick(), dialog, fileName)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
