@@ -5,9 +5,9 @@
 ' Arguments: port, starting mode (serial or hid), tags file, firmware version, firmware date,
 ' model code, USB vendor id and product id (all three in hex).
 ' The tags file holds the tags in the field, one a line: kind (15693, 14443A or FeliCa), UID in
-' hex as the screens show it, then its blocks (pages for 14443A) as 8 hex digits each. Tags, the
-' 112 setting bytes and the reading switch are kept in memory; each command handled is logged
-' on stderr. While in HID mode (see stubs/SwitchKeyboardSerial) the unit does not answer.
+' hex as the screens show it, then its blocks (pages for 14443A) as 8 hex digits each. Tags and
+' the 112 setting bytes are kept in memory; each command handled, the reading switch included, is
+' logged on stderr. While in HID mode (see stubs/SwitchKeyboardSerial) the unit does not answer.
 Module UnitStandIn
 
     Private Const STX As Byte = &H2, ETX As Byte = &H3, CR As Byte = &HD, ACK As Byte = &H30, NAK As Byte = &H31
