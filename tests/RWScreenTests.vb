@@ -117,6 +117,13 @@ Public Class RWScreenTests
         Assert.Equal("入力したデータをブロックメモリに書き込みました。", C(Of Control)("txtMessage").Text)
         Assert.Contains("WRITE 2 4F4B0000", Unit.Log)
 
+        ' The tag has blocks 0 to 27: the write stops at block 28 and says so.
+        C(Of NumericUpDown)("numBLK_WT").Value = 26
+        C(Of NumericUpDown)("numCNT_WT").Value = 4
+        Click("btnWrite")
+        Assert.Equal("ブロックメモリへの書き込みが正常に行えませんでした", C(Of Control)("txtMessage").Text)
+        WaitUntil(Function() Unit.Log.Any(Function(l) l.StartsWith("WRITE 27 ")))
+
         C(Of NumericUpDown)("numBLK_RD").Value = 2
         C(Of NumericUpDown)("numCNT_RD").Value = 2
         Click("btnRead")

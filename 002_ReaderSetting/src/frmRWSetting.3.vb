@@ -778,6 +778,7 @@ Partial Public Class frmRWSetting
                 ret = AsiRw.WriteSingleBlock((btBlockNo + i), btData, ulUID, 0)
                 If ret <> 0 Then
                     txtMessage.Text = "ブロックメモリへの書き込みが正常に行えませんでした"
+                    Exit For
                 End If
             Next
             If i >= btCount Then
