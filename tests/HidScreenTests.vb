@@ -120,13 +120,17 @@ Public Class HidScreenTests
     <Fact>
     Public Sub GetSettingsFillsTheScreenFromTheUnit()
         StartHid()
+        ' A unit that has been sent no settings refuses to give any.
+        ShowMaintenance()
+        Assert.Equal({"ユニットと通信中にエラーが発生しました。"}, Click("btnGetSetting"))
+        Assert.True(Form.Visible)
+
         C(Of NumericUpDown)("numItemCount").Value = 2
         C(Of ComboBox)("cmbDelimit").SelectedIndex = 5
         Click("btnSendSetting")
         C(Of NumericUpDown)("numItemCount").Value = 0
         C(Of ComboBox)("cmbDelimit").SelectedIndex = 0
 
-        ShowMaintenance()
         Assert.Empty(Click("btnGetSetting"))
 
         Assert.Contains("GET SETTINGS", Unit.Log)

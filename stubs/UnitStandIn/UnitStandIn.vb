@@ -7,7 +7,8 @@
 ' The tags file holds the tags in the field, one a line: kind (15693, 14443A or FeliCa), UID in
 ' hex as the screens show it, then its blocks (pages for 14443A) as 8 hex digits each. Tags and
 ' the 112 setting bytes are kept in memory; each command handled, the reading switch included, is
-' logged on stderr. While in HID mode (see stubs/SwitchKeyboardSerial) the unit does not answer.
+' logged on stderr. Until it has been sent settings (F1) it has none to give, and refuses F2
+' (NAK). While in HID mode (see stubs/SwitchKeyboardSerial) the unit does not answer.
 Module UnitStandIn
 
     Private Const STX As Byte = &H2, ETX As Byte = &H3, CR As Byte = &HD, ACK As Byte = &H30, NAK As Byte = &H31
@@ -20,7 +21,7 @@ Module UnitStandIn
     End Class
 
     Private m_Tags As New List(Of Tag)
-    Private m_Settings(111) As Byte
+    Private m_Settings As Byte()
     Private m_Version, m_Date As String
     Private m_Model As UShort
     Private m_Unplugged As Boolean
@@ -182,8 +183,10 @@ Module UnitStandIn
                 Log("SETTINGS " & Hex(d))
                 Return New Byte() {}
             Case &HF2
-                Log("GET SETTINGS")
-                Return m_Settings
+                If m_Settings IsNot Nothing Then
+                    Log("GET SETTINGS")
+                    Return m_Settings
+                End If
             Case &HF3
                 Log(If(d(0) = 1, "READING STOPPED", "READING RESUMED"))
                 Return New Byte() {}
