@@ -20,4 +20,5 @@ unit=$!
 trap 'kill $unit 2>/dev/null' EXIT
 until grep -q START unit.log 2>/dev/null; do sleep 0.1; done
 [ -e /dev/snd ] || export ALSA_CONFIG_PATH="$root/stubs/alsa/asound.conf"
+export FONTCONFIG_FILE="$root/stubs/fonts/fonts.conf"
 LD_PRELOAD="$root/stubs/bin/libserialshim.so" mono "$exe" "$@"
