@@ -120,8 +120,7 @@ Public Class ItemConfig
             t = Mid$(value, n * 2 + 1, 2)
             b(n) = Convert.ToByte(t, 16)
         Next
-        SetSettingBytes(b)
-        Return Nothing
+        Return SetSettingBytes(b)
     End Function
     ''' <summary>
     ''' Byte order is position, byte count, conversion, trim, endian, decimals, sign, comma, the
@@ -152,9 +151,11 @@ Public Class ItemConfig
             ' Only a byte of exactly 1 checks the box; any other value clears it.
             If SetValue(6) = 1 Then chkSign.Checked = True Else chkSign.Checked = False
             If SetValue(7) = 1 Then chkComma.Checked = True Else chkComma.Checked = False
+            Return True
         Catch ex As Exception
             Console.WriteLine(ex.ToString)
         End Try
+        Return False
     End Function
     Public Function GetSetitngs() As ItemConfigSetting
         Dim ics As New ItemConfigSetting
