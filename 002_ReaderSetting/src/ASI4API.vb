@@ -388,6 +388,7 @@ Public Class ASI4API
             Me.m_ComPort.BaudRate = nBaudRate
             Me.m_ComPort.Parity = nParity
             Me.m_ComPort.DataBits = nDataBits
+            Me.m_ComPort.StopBits = CType(nStpBits, IO.Ports.StopBits)
             ' With nFlow 0, DTR is raised and no handshake is used; any other value selects
             ' RTS/CTS handshaking.
             If nFlow = 0 Then
@@ -592,7 +593,7 @@ Public Class ASI4API
             m_SendBuff(nofs) = CByte(sum And &HFF) : nofs += 1
             m_SendBuff(nofs) = CR : nofs += 1
 
-            ComPort_Write(m_SendBuff, 0, nofs)
+            If ComPort_Write(m_SendBuff, 0, nofs) < 0 Then Return False
             CallOnIOPacket(PacketType.TX_PACKET, m_SendBuff, nofs, 0)
             Return True
 
@@ -1272,7 +1273,7 @@ Public Class ASI4API
                 ' CByte and returns STS_ERR.
                 For mLen = 0 To count - 1
 
-                    retSingle = ReadSingleBlock(CByte(mLen + blockNum), btCmdSocket, uid, OptionFlag.UID_DIRECT, DEFAULT_UNITADDRESS)
+                    retSingle = ReadSingleBlock(CByte(mLen + blockNum), btCmdSocket, uid, OptionFlag.UID_DIRECT, unitAddress)
                     If retSingle <> AsiStatus.STS_OK Then Return retSingle
                     System.Buffer.BlockCopy(btCmdSocket, 0, readBuffer, mLen * 4, 4)
 
