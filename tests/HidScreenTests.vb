@@ -190,6 +190,25 @@ Public Class HidScreenTests
         Dim boxes As Control.ControlCollection = C(Of Panel)("flpRDCmdDataHex").Controls
         Assert.Equal({"34353637", "38393A3B"}, {boxes(0).Text, boxes(1).Text})
         Assert.Equal("456789:;", C(Of TextBox)("txtReadData").Text)
+
+        ' A Type A read gives four pages: three asked for on the 8-page tag are one read, shown
+        ' as four pages, the rest greyed.
+        C(Of RadioButton)("optNTag").Checked = True
+        C(Of NumericUpDown)("numCNT_RD").Value = 3
+        Click("btnReadTag")
+        Assert.Equal("ブロックメモリを読み取りました。", C(Of TextBox)("txtMessage").Text)
+        Assert.Equal({"51525354", "5D5E5F60"}, {boxes(0).Text, boxes(3).Text})
+        Assert.Equal(Color.LightGray, boxes(4).BackColor)
+
+        ' Reads that run past block 255 fail, say so and still turn the RF off.
+        Form.Dispose()
+        Unit.Dispose()
+        StartHid(New Unit("14443A 04A1B2C3D4E5F6 " & String.Join(" ", Enumerable.Repeat("41424344", 260))))
+        C(Of RadioButton)("optNTag").Checked = True
+        C(Of NumericUpDown)("numBLK_RD").Value = 252
+        C(Of NumericUpDown)("numCNT_RD").Value = 5
+        Assert.StartsWith("エラーが発生しました。", Click("btnReadTag").Single())
+        WaitUntil(Function() Unit.Log.Contains("RF 0"))
     End Sub
 
     <Fact>
@@ -317,6 +336,13 @@ Public Class HidScreenTests
         C(Of ComboBox)("cmbUID").SelectedIndex = 0
         Assert.Equal({"ICの読み取り対象が選択されていません"}, Click("btnSendSetting"))
         Assert.DoesNotContain(Unit.Log, Function(l) l.StartsWith("SETTINGS"))
+
+        ' A FeliCa service code left empty
+        C(Of ComboBox)("cmbUID").SelectedIndex = 1
+        C(Of TextBox)("txtFeliCaServiceCode").Text = ""
+        Assert.Equal({"入力したデータが不正です。"}, Click("btnSendSetting"))
+        Assert.DoesNotContain(Unit.Log, Function(l) l.StartsWith("SETTINGS"))
+        C(Of TextBox)("txtFeliCaServiceCode").Text = "0000"
 
         ' MIFARE authentication on a model without it, then a key that is not hex
         C(Of CheckBox)("chkMifareBLK").Checked = True

@@ -153,6 +153,15 @@ Public Class RWScreenTests
         Assert.Contains("WRITE 1 07000000", Unit.Log)
         Assert.Equal(28, Unit.Log.Count(Function(l) l.StartsWith("WRITE ")))
         Assert.Contains("DSFID 41", Unit.Log)
+
+        ' A tag with fewer blocks refuses the rest: the write ends and says so.
+        Form.Dispose()
+        Unit.Dispose()
+        StartRW(New Unit("15693 E0040150A1B2C3D4 30313233 34353637"))
+        Messages(Sub() Run(Form, "btnStart_Click", Form, EventArgs.Empty))
+        WaitUntil(Function() C(Of Button)("btnEnd").Enabled)
+        Assert.Equal("ICタグに書き込み中にエラーが発生しました", C(Of Control)("txtMessage").Text)
+        Assert.DoesNotContain("DSFID 41", Unit.Log)
     End Sub
 
     <Fact>

@@ -115,7 +115,7 @@ Partial Public Class frmHID
             Try
                 .OnIOPacket = Nothing
 
-                Dim strPortName() As String = cmbComPort.Text.Split(New Char() {" "c})
+                Dim strPortName() As String = cmbComPort.Text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
                 If strPortName.Length < 1 Then
                     MsgBox("リーダライタが接続されていません。")
@@ -214,10 +214,13 @@ Partial Public Class frmHID
                 Exit Sub
             End If
             ' Restarting the one-second timer keeps the worker loop alive. Timer1_Tick clears
-            ' ProcessEnabled, so a second without this restart ends the loop.
-            Timer1.Stop()
-            Timer1.Interval = 1000
-            Timer1.Start()
+            ' ProcessEnabled, so a second without this restart ends the loop. The restart runs on
+            ' the form's thread, whose messages bring the ticks.
+            Me.Invoke(New SimpleDelegate(Sub()
+                                             Timer1.Stop()
+                                             Timer1.Interval = 1000
+                                             Timer1.Start()
+                                         End Sub))
 
             ' X16 always yields 16 zero-padded hex digits, so the loop reads exactly 8 byte pairs,
             ' with the most significant byte first.
@@ -248,9 +251,11 @@ Partial Public Class frmHID
             If ret = 0 Then
 
                 m_RecCount += 1
-                Timer1.Stop()
-                Timer1.Interval = 1000
-                Timer1.Start()
+                Me.Invoke(New SimpleDelegate(Sub()
+                                                 Timer1.Stop()
+                                                 Timer1.Interval = 1000
+                                                 Timer1.Start()
+                                             End Sub))
 
             Else
                 m_Error = 2
@@ -303,6 +308,9 @@ Partial Public Class frmHID
                         txtMessage.Update()
 
                         m_RecCount = i - 1
+                        For j = 0 To 3
+                            bUID(j) = Convert.ToByte(Mid(m_BlockData(m_RecCount), j * 2 + 1, 2), 16)
+                        Next j
                         ' Each block gets up to 5 attempts. If the last attempt still fails, the
                         ' whole write stops with m_Error 2.
                         For j = 1 To 5
@@ -1051,6 +1059,8 @@ Partial Public Class frmHID
 
 
         Catch ex As Exception
+            ExceptionProc(ex, "cmdSelect_Click()")
+            cmdScanUSB.Enabled = True ' ユーザー操作許可
         End Try
 
     End Sub

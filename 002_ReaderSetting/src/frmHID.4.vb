@@ -349,9 +349,11 @@ Partial Public Class frmHID
             ' 【コードにブロック参照ID情報を追加】
             ' 18行目	4-34H	 : Felica参照ID情報A（system code / service code) 
             BlockData(18) = "00000000"
-            ' Row 19 joins the two text boxes unchecked. Together they must form exactly eight hex
-            ' digits, because the checksum and the send loop parse every row in 2-character pairs.
+            ' Row 19 joins the two text boxes. Together they must start with eight hex digits,
+            ' because the checksum and the send loop parse every row in 2-character pairs, so
+            ' Hex2Array refuses anything shorter with its message.
             BlockData(19) = txtFeliCaSystemCode.Text & txtFeliCaServiceCode.Text
+            If Hex2Array(BlockData(19), ByteCode, 4, 2) = False Then Return False
 
             ' 20行目	4-35H	 : Mifare参照ID情報A（key type / key1 / key2 / key3)
             If chkMifareBLK.Checked = True Then
@@ -435,6 +437,7 @@ Partial Public Class frmHID
 
             ' Add ID参照ID入れる場所が無いので追加
             BlockData(23) = txtFeliCaSystemCode.Text & txtFeliCaServiceCode.Text
+            If Hex2Array(BlockData(23), ByteCode, 4, 2) = False Then Return False
         End If
 
         ' Mode
@@ -766,16 +769,16 @@ Partial Public Class frmHID
                     ret = AsiRw.ReadMultiBlock(CByte(Block), CByte(Cnt), Data, uid, ASI4API.OptionFlag.UID_DIRECT, nRD)
                     StepSize = 4 ' ISO15693　ブロックサイズは1ブロック辺り4Byte
                 Else
-                    StepSize = 16
-                    ' Each Type A read copies 16 bytes into Data and advances the start block by
-                    ' 4. Data holds 257 bytes, so at most 16 reads fit.
+                    StepSize = 4
+                    ' Each Type A read copies 16 bytes, four blocks, into Data, so the start block
+                    ' and the count move by 4. Data holds 257 bytes, so at most 16 reads fit.
                     While (Cnt > 0)
                         ' 16バイト毎に読み込む
                         ret = AsiRw.TypeA_Read(CByte(Block), 1, Data2, RemLen2, nRD)
                         If ret <> 0 Then
                             Exit While
                         End If
-                        Cnt -= 1
+                        Cnt -= 4
                         Block += 4
 
                         Buffer.BlockCopy(Data2, 0, Data, nBlockIndex, 16)
@@ -824,10 +827,12 @@ Partial Public Class frmHID
             ComClose()
             SetFunctionEnable(True)
         Catch ex As Exception
-
+            ExceptionProc(ex, "btnReadTag_Click()")
+            AsiRw.SetRFPower(False, 0)
+            ComClose()
         End Try
-        ' This runs even when an exception was swallowed above, so the buttons are not left
-        ' disabled. The early exit before SetFunctionEnable(False) skips it.
+        ' This runs even after an exception above, so the buttons are not left disabled. The
+        ' early exit before SetFunctionEnable(False) skips it.
         SetFunctionEnable(True)
     End Sub
 #End Region

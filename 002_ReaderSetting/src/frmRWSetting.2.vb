@@ -173,7 +173,7 @@ Partial Public Class frmRWSetting
                 .OnIOPacket = Nothing
                 ' The port name is the first space-separated token, so "COM3 <USB> silabser0"
                 ' opens "COM3".
-                strPort = cmbComPort.Text.Split(" "c)
+                strPort = cmbComPort.Text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 If strPort.Length < 1 Then
                     MsgBox("リーダライタが接続されていません。")
                     Return False

@@ -338,10 +338,13 @@ Partial Public Class frmRWSetting
             End If
 
             ' Restarting Timer1 after each successful step gives the next step one second. If
-            ' Timer1_Tick fires first, ProcessEnabled turns False and the run sequence ends.
-            Me.Timer1.Stop()
-            Me.Timer1.Interval = 1000
-            Me.Timer1.Start()
+            ' Timer1_Tick fires first, ProcessEnabled turns False and the run sequence ends. The
+            ' restart runs on the form's thread, whose messages bring the ticks.
+            Me.Invoke(New SimpleDelegate(Sub()
+                                             Me.Timer1.Stop()
+                                             Me.Timer1.Interval = 1000
+                                             Me.Timer1.Start()
+                                         End Sub))
             '成功
             strUid = m_NowUID.ToString("X16")
             For i = 0 To 7
@@ -375,9 +378,11 @@ Partial Public Class frmRWSetting
             If ret = 0 Then
                 '成功
                 m_RecCount = m_RecCount + 1
-                Me.Timer1.Stop()
-                Me.Timer1.Interval = 1000
-                Me.Timer1.Start()
+                Me.Invoke(New SimpleDelegate(Sub()
+                                                 Me.Timer1.Stop()
+                                                 Me.Timer1.Interval = 1000
+                                                 Me.Timer1.Start()
+                                             End Sub))
             Else
                 '無効タグ
                 m_Error = 2
@@ -427,10 +432,11 @@ Partial Public Class frmRWSetting
                         strDisp = strDisp & "□"
                     End If
                 Next
-                ' A failed step stops Timer1 but leaves ProcessEnabled unchanged, so
-                ' AsyncRunCommand alone decides whether another run starts.
+                ' A failed step stops Timer1 and clears ProcessEnabled, so AsyncRunCommand
+                ' reports m_Error and shuts down.
                 If m_Error > 0 Then
                     Me.Timer1.Stop()
+                    ProcessEnabled = False
                 ElseIf m_RecCount = 28 Then
                     strDisp = "書き込み完了しました"
                     ' Clearing ProcessEnabled here makes AsyncRunCommand take the shutdown branch.
