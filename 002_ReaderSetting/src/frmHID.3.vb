@@ -308,9 +308,7 @@ Partial Public Class frmHID
                         txtMessage.Update()
 
                         m_RecCount = i - 1
-                        For j = 0 To 3
-                            bUID(j) = Convert.ToByte(Mid(m_BlockData(m_RecCount), j * 2 + 1, 2), 16)
-                        Next j
+                        Hex2Array(m_BlockData(m_RecCount), bUID, 4, 2)
                         ' Each block gets up to 5 attempts. If the last attempt still fails, the
                         ' whole write stops with m_Error 2.
                         For j = 1 To 5
