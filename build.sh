@@ -8,7 +8,7 @@ mkdir -p stubs/bin
 gcc -shared -fPIC -O2 -Wall -o stubs/bin/libkernel32.so stubs/kernel32/kernel32.c
 gcc -shared -fPIC -O2 -Wall -o stubs/bin/libserialshim.so stubs/serialshim/serialshim.c -ldl
 dotnet build ReaderSetting.slnx -nologo -v q
-for exe in 002_ReaderSetting/src/bin/Debug/net48 002_ReaderSetting/RWSetting/bin/Debug/net48 tests/bin/Debug/net48; do
+for exe in ReaderSetting/src/bin/Debug/net48 ReaderSetting/RWSetting/bin/Debug/net48 tests/bin/Debug/net48; do
     [ -d "$exe" ] && cp stubs/bin/libkernel32.so "$exe/"
 done
 if [ "$1" = test ]; then

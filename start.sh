@@ -6,8 +6,8 @@
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 case "$1" in
-    hid) dir=002_ReaderSetting/src/bin/Debug/net48 exe=ReaderSetting.exe ;;
-    rw) dir=002_ReaderSetting/RWSetting/bin/Debug/net48 exe=RWSetting.exe ;;
+    hid) dir=ReaderSetting/src/bin/Debug/net48 exe=ReaderSetting.exe ;;
+    rw) dir=ReaderSetting/RWSetting/bin/Debug/net48 exe=RWSetting.exe ;;
     *) echo "usage: $0 hid|rw [serial|hid] [tags file] [program arguments...]" >&2; exit 2 ;;
 esac
 mode=${2:-serial}
