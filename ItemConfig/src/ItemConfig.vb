@@ -24,14 +24,12 @@ Public Class ItemConfig
             Return m_ItemNumber
         End Get
         Set(ByVal value As Integer)
-            Dim c As String
-            Dim cirecle As String = "①②③④⑤⑥⑦⑧⑨⑩"
+            Dim circledNumbers As String = "①②③④⑤⑥⑦⑧⑨⑩"
             m_ItemNumber = value
             ' Mid$ is 1-based, so item 3 shows the third circled digit. Outside 1 to 10 the number
             ' is stored but the shown text is left unchanged.
             If value >= 1 And value <= 10 Then
-                c = Mid$(cirecle, value, 1)
-                txtItemNumber.Text = Mid$(cirecle, value, 1)
+                txtItemNumber.Text = Mid$(circledNumbers, value, 1)
             End If
 
         End Set
@@ -403,7 +401,7 @@ Public Class ItemConfigSetting
         i += 1
         ReadSize = (read(i) And &HFF)
         i += 1
-        EditType = CType(read(i) And &HFF, Integer)
+        EditType = (read(i) And &HFF)
         i += 1
         TrimSpace = (read(i) And &HFF)
         i += 1
@@ -419,16 +417,16 @@ Public Class ItemConfigSetting
     ''' Each value keeps its low byte only, so 300 is written as 44 and -1 as 255.
     ''' </summary>
     Function GetData() As Byte()
-        Dim AS8 As New List(Of Byte)(8)
-        AS8.Add(Convert.ToByte(StartPos And &HFF))              'd00:読み込み開始位置
-        AS8.Add(Convert.ToByte(ReadSize And &HFF))              'd01:読み込みバイト数
-        AS8.Add(Convert.ToByte(EditType And &HFF))              'd02:量子変換
-        AS8.Add(Convert.ToByte(TrimSpace And &HFF))             'd03:前後取り除き
-        AS8.Add(Convert.ToByte(Endian And &HFF))                'd04:エンディアン
-        AS8.Add(Convert.ToByte(DecimalDigit And &HFF))          'd05:小数点以下桁数
-        AS8.Add(Convert.ToByte(If(Signed, 1, 0)))               'd06:符号
-        AS8.Add(Convert.ToByte(If(InsertComma, 1, 0)))          'd07:カンマ挿入
-        Return AS8.ToArray
+        Dim bytes As New List(Of Byte)(8)
+        bytes.Add(Convert.ToByte(StartPos And &HFF))            'd00:読み込み開始位置
+        bytes.Add(Convert.ToByte(ReadSize And &HFF))            'd01:読み込みバイト数
+        bytes.Add(Convert.ToByte(EditType And &HFF))            'd02:量子変換
+        bytes.Add(Convert.ToByte(TrimSpace And &HFF))           'd03:前後取り除き
+        bytes.Add(Convert.ToByte(Endian And &HFF))              'd04:エンディアン
+        bytes.Add(Convert.ToByte(DecimalDigit And &HFF))        'd05:小数点以下桁数
+        bytes.Add(Convert.ToByte(If(Signed, 1, 0)))             'd06:符号
+        bytes.Add(Convert.ToByte(If(InsertComma, 1, 0)))        'd07:カンマ挿入
+        Return bytes.ToArray
     End Function
 
 End Class
