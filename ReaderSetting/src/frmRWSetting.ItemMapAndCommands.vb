@@ -90,7 +90,6 @@ Partial Public Class frmRWSetting
     Private Function READ_INI_FILE(ByVal strSection As String, ByVal strKey As String, ByVal strDefault As String) As String
         Dim RetSize As Integer
         Dim strIniFile As String
-        Dim work As String
 
         Dim strRet As New System.Text.StringBuilder
         Try
@@ -590,7 +589,7 @@ Partial Public Class frmRWSetting
 
     End Sub
 
-    Private Sub chkInyoChar_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDlmtChar.CheckedChanged
+    Private Sub chkDlmtChar_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDlmtChar.CheckedChanged
         ' The custom delimiter text and the delimiter list are mutually exclusive.
         txtDlmtChar.Enabled = chkDlmtChar.Checked
         cmbDelimit.Enabled = Not chkDlmtChar.Checked

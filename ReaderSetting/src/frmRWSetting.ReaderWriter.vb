@@ -109,15 +109,15 @@ Partial Public Class frmRWSetting
         LoadSettingFromIniFile()
     End Sub
 #End Region
-	Private Function UCKZEN(ByVal s As String) As Boolean
+	Private Function IsFullWidth(ByVal s As String) As Boolean
 
 		Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift-JIS")
 
 		' The result is True only when every character takes 2 bytes in Shift-JIS.
 		If enc.GetByteCount(s) = (s.Length * 2) Then
-			UCKZEN = True
+			IsFullWidth = True
 		Else
-			UCKZEN = False
+			IsFullWidth = False
 		End If
 	End Function
 

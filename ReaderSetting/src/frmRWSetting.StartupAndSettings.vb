@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 Partial Public Class frmRWSetting
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmTagChecker_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmRWSetting_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Clearing ProcessEnabled asks the worker to stop. DoEvents keeps messages flowing so the
         ' worker's UI-thread callbacks can finish before the form closes.
         While BackgroundWorker1.IsBusy
@@ -14,7 +14,7 @@ Partial Public Class frmRWSetting
         End While
     End Sub
 
-    Private Sub frmTagChecker_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub frmRWSetting_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim strDummy() As String
         strDummy = Split(System.Windows.Forms.Application.ProductVersion, ".")
         ' The minor version is padded to two digits, so version 1.2.3 shows as "Ver.1.02.3".
@@ -248,7 +248,7 @@ Partial Public Class frmRWSetting
 
     Private Sub DispBlockData(ByVal BlockData() As String)
         Dim i, j, k As Integer
-        Dim uid, nw, fl, mo As Byte
+        Dim bData1, bData2, bData3, bData4 As Byte
         Dim strData As String
         Dim strTemp As String
         Dim nBytes As Integer
@@ -260,36 +260,36 @@ Partial Public Class frmRWSetting
         Try
             k = 0
             i = 1
-            uid = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
-            nw = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
-            fl = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
-            mo = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
-            numCheckUID.Value = CType(uid, Decimal)
-            If nw = 1 Then
+            bData1 = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
+            bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
+            bData3 = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
+            bData4 = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
+            numCheckUID.Value = CType(bData1, Decimal)
+            If bData2 = 1 Then
                 chkNoSame.Checked = True
             Else
                 chkNoSame.Checked = False
             End If
-            If fl = 0 Then
+            If bData3 = 0 Then
                 cmbFeliCa.SelectedIndex = 0
             Else
                 cmbFeliCa.SelectedIndex = 1
             End If
             i = i + 1
-            uid = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
-            nw = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
-            fl = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
-            mo = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
-            If uid = 0 Then
+            bData1 = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
+            bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
+            bData3 = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
+            bData4 = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
+            If bData1 = 0 Then
                 cmbUID.SelectedIndex = 0
             Else
                 cmbUID.SelectedIndex = 1
             End If
-            numItemCount.Value = nw
-            nCount = nw
+            numItemCount.Value = bData2
+            nCount = bData2
             chkDlmtChar.Checked = False
             txtDlmtChar.Text = ""
-            Select Case fl
+            Select Case bData3
                 Case 0
                     cmbDelimit.SelectedIndex = 0
                 Case 59
@@ -301,41 +301,41 @@ Partial Public Class frmRWSetting
                 Case Else
                     cmbDelimit.SelectedIndex = 0
                     chkDlmtChar.Checked = True
-                    txtDlmtChar.Text = Chr(fl)
+                    txtDlmtChar.Text = Chr(bData3)
             End Select
-            cmbTerminate.SelectedIndex = mo
+            cmbTerminate.SelectedIndex = bData4
             i = i + 1
-            uid = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
-            nw = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
-            fl = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
-            mo = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
-            cmbHex.SelectedIndex = uid
+            bData1 = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
+            bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
+            bData3 = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
+            bData4 = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
+            cmbHex.SelectedIndex = bData1
             ' UID mode 2 is only restored when the stored UID flag is on and this byte is 1, which
             ' mirrors how EditBlockData writes it.
             If cmbUID.SelectedIndex > 0 Then
-                If nw = 1 Then
+                If bData2 = 1 Then
                     cmbUID.SelectedIndex = 2
                 End If
             End If
-            numUIDPos.Value = CType(fl, Decimal)
+            numUIDPos.Value = CType(bData3, Decimal)
             ' With UID output off the length byte is 0, below the box's minimum.
-            If mo < numUIDBytes.Minimum Then mo = CByte(numUIDBytes.Minimum)
-            numUIDBytes.Value = CType(mo, Decimal)
+            If bData4 < numUIDBytes.Minimum Then bData4 = CByte(numUIDBytes.Minimum)
+            numUIDBytes.Value = CType(bData4, Decimal)
             i = i + 1
-            uid = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
-            nw = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
-            fl = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
-            mo = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
+            bData1 = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
+            bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
+            bData3 = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
+            bData4 = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
             ' Block 1 told whether FeliCa is read; this byte is the output order, the list index
             ' less one, as EditBlockData writes it.
             If cmbFeliCa.SelectedIndex > 0 Then
-                cmbFeliCa.SelectedIndex = uid + 1
+                cmbFeliCa.SelectedIndex = bData1 + 1
             End If
-            cmbBaudRate.SelectedIndex = nw
-            cmbFlow.SelectedIndex = (fl And &HC0) >> 6
-            cmbParity.SelectedIndex = (fl And &H30) >> 4
-            cmbDataBit.SelectedIndex = (fl And &HC) >> 2
-            cmbStopBit.SelectedIndex = fl And &H3
+            cmbBaudRate.SelectedIndex = bData2
+            cmbFlow.SelectedIndex = (bData3 And &HC0) >> 6
+            cmbParity.SelectedIndex = (bData3 And &H30) >> 4
+            cmbDataBit.SelectedIndex = (bData3 And &HC) >> 2
+            cmbStopBit.SelectedIndex = bData3 And &H3
             ' Each item uses two consecutive blocks, starting at block 5, so item j is in blocks
             ' 5+2j and 6+2j. Items at or above the stored count keep their current settings.
             For j = 0 To 7
@@ -362,13 +362,13 @@ Partial Public Class frmRWSetting
                 chkPreFix.Checked = True
             End If
             i = 23
-            uid = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
-            nw = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
-            fl = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
-            mo = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
-            cmbBuzzer.SelectedIndex = uid
-            cmbVol.SelectedIndex = nw
-            Select Case fl
+            bData1 = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
+            bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
+            bData3 = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
+            bData4 = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
+            cmbBuzzer.SelectedIndex = bData1
+            cmbVol.SelectedIndex = bData2
+            Select Case bData3
                 Case 0
                     cmbInyo.SelectedIndex = 0
                 Case 34
@@ -385,34 +385,34 @@ Partial Public Class frmRWSetting
     End Sub
 
     Private Function EditBlockData(ByRef BlockData() As String) As Boolean
-        Dim uid, nw, fl, mo As Byte
+        Dim bData1, bData2, bData3, bData4 As Byte
         Dim i As Integer
         Dim nCount As Integer
         Dim strTemp As String
         Dim strTemp1 As String
         Dim nSum As Integer = 0
 
-        uid = CType(numCheckUID.Value, Byte)
+        bData1 = CType(numCheckUID.Value, Byte)
         If chkNoSame.Checked Then
-            nw = 1
+            bData2 = 1
         Else
-            nw = 0
+            bData2 = 0
         End If
         If cmbFeliCa.SelectedIndex = 0 Then
-            fl = 0
+            bData3 = 0
         Else
-            fl = 1
+            bData3 = 1
         End If
-        mo = 0
-        BlockData(1) = uid.ToString("X2") & nw.ToString("X2") & fl.ToString("X2") & mo.ToString("X2")
+        bData4 = 0
+        BlockData(1) = bData1.ToString("X2") & bData2.ToString("X2") & bData3.ToString("X2") & bData4.ToString("X2")
 
         If cmbUID.SelectedIndex = 0 Then
-            uid = 0
+            bData1 = 0
         Else
-            uid = 1
+            bData1 = 1
         End If
         nCount = CType(numItemCount.Value, Integer)
-        nw = CType(numItemCount.Value, Byte)
+        bData2 = CType(numItemCount.Value, Byte)
         ' A custom delimiter overrides the combo box. Only the first character's code is stored,
         ' and it must be a single-byte ASCII character.
         If chkDlmtChar.Checked = True Then
@@ -422,59 +422,59 @@ Partial Public Class frmRWSetting
                 Return False
             End If
             strTemp1 = txtDlmtChar.Text
-            If Asc(strTemp1) > 127 Or UCKZEN(strTemp1) = True Then
+            If Asc(strTemp1) > 127 Or IsFullWidth(strTemp1) = True Then
                 MsgBox("区切り文字は半角英数記号のみです")
                 Return False
             End If
-            fl = CType(Asc(txtDlmtChar.Text), Byte)
+            bData3 = CType(Asc(txtDlmtChar.Text), Byte)
         Else
             ' Combo index to delimiter code: none, ";" (&H3B), "," (&H2C), space (&H20).
             ' DispBlockData maps these codes back, and treats any other code as a custom
             ' character.
             Select Case cmbDelimit.SelectedIndex
                 Case 0
-                    fl = 0
+                    bData3 = 0
                 Case 1
-                    fl = &H3B
+                    bData3 = &H3B
                 Case 2
-                    fl = &H2C
+                    bData3 = &H2C
                 Case 3
-                    fl = &H20
+                    bData3 = &H20
                 Case Else
-                    fl = 0
+                    bData3 = 0
             End Select
         End If
-        mo = CType(cmbTerminate.SelectedIndex, Byte)
-        BlockData(2) = uid.ToString("X2") & nw.ToString("X2") & fl.ToString("X2") & mo.ToString("X2")
+        bData4 = CType(cmbTerminate.SelectedIndex, Byte)
+        BlockData(2) = bData1.ToString("X2") & bData2.ToString("X2") & bData3.ToString("X2") & bData4.ToString("X2")
 
-        uid = CType(cmbHex.SelectedIndex, Byte)
+        bData1 = CType(cmbHex.SelectedIndex, Byte)
         If cmbUID.SelectedIndex = 2 Then
-            nw = 1
+            bData2 = 1
         Else
-            nw = 0
+            bData2 = 0
         End If
 
-        fl = CType(numUIDPos.Value, Byte)
+        bData3 = CType(numUIDPos.Value, Byte)
         ' The UID length byte is fixed at 8 whenever UID output is on.
         If cmbUID.SelectedIndex = 0 Then
-            mo = 0
+            bData4 = 0
         Else
-            mo = 8
+            bData4 = 8
         End If
-        BlockData(3) = uid.ToString("X2") & nw.ToString("X2") & fl.ToString("X2") & mo.ToString("X2")
+        BlockData(3) = bData1.ToString("X2") & bData2.ToString("X2") & bData3.ToString("X2") & bData4.ToString("X2")
 
         If cmbFeliCa.SelectedIndex = 0 Then
-            uid = 0
+            bData1 = 0
         Else
-            uid = CType(cmbFeliCa.SelectedIndex - 1, Byte)
+            bData1 = CType(cmbFeliCa.SelectedIndex - 1, Byte)
         End If
-        nw = CType(cmbBaudRate.SelectedIndex, Byte)
+        bData2 = CType(cmbBaudRate.SelectedIndex, Byte)
         ' Line settings packed into one byte: flow in bits 7-6, parity in 5-4, data bits in 3-2,
         ' stop bits in 1-0. For example, flow 0, parity 1, data bit 1 and stop 0 give &H14.
         ' DispBlockData unpacks the same masks, so both sides must change together.
-        fl = CType(cmbParity.SelectedIndex, Byte) << 4 Or CType(cmbDataBit.SelectedIndex, Byte) << 2 Or CType(cmbStopBit.SelectedIndex, Byte) Or CType(cmbFlow.SelectedIndex, Byte) << 6
-        mo = 0
-        BlockData(4) = uid.ToString("X2") & nw.ToString("X2") & fl.ToString("X2") & mo.ToString("X2")
+        bData3 = CType(cmbParity.SelectedIndex, Byte) << 4 Or CType(cmbDataBit.SelectedIndex, Byte) << 2 Or CType(cmbStopBit.SelectedIndex, Byte) Or CType(cmbFlow.SelectedIndex, Byte) << 6
+        bData4 = 0
+        BlockData(4) = bData1.ToString("X2") & bData2.ToString("X2") & bData3.ToString("X2") & bData4.ToString("X2")
 
         ' Eight items, two 8-hex-digit blocks each, fill blocks 5 to 20. Items beyond the item
         ' count are sent as zeros.
@@ -499,9 +499,9 @@ Partial Public Class frmRWSetting
         For i = 0 To 7
             If i < c.Length And chkPreFix.Checked = True Then
                 Dim strInput As String = New String(c)
-                ' This rejects the whole prefix if any character code is above 127 or UCKZEN flags
+                ' This rejects the whole prefix if any character code is above 127 or IsFullWidth flags
                 ' the string, and nothing is written to the port.
-                If Asc(c(i)) > 127 Or UCKZEN(strInput) = True Then
+                If Asc(c(i)) > 127 Or IsFullWidth(strInput) = True Then
                     MsgBox("プレフィックスデータは半角英数記号のみです")
                     Return False
                 End If
@@ -517,21 +517,21 @@ Partial Public Class frmRWSetting
         Next
         ' Buzzer and volume are stored as raw combo indexes, so the item order in those combo
         ' boxes is part of the block format.
-        uid = CType(cmbBuzzer.SelectedIndex, Byte)
-        nw = CType(cmbVol.SelectedIndex, Byte)
+        bData1 = CType(cmbBuzzer.SelectedIndex, Byte)
+        bData2 = CType(cmbVol.SelectedIndex, Byte)
         ' Quote character code: none, 34 (double quote) or 39 (single quote).
         Select Case cmbInyo.SelectedIndex
             Case 0
-                fl = 0
+                bData3 = 0
             Case 1
-                fl = 34
+                bData3 = 34
             Case 2
-                fl = 39
+                bData3 = 39
             Case Else
-                fl = 0
+                bData3 = 0
         End Select
-        mo = 0
-        BlockData(23) = uid.ToString("X2") & nw.ToString("X2") & fl.ToString("X2") & mo.ToString("X2")
+        bData4 = 0
+        BlockData(23) = bData1.ToString("X2") & bData2.ToString("X2") & bData3.ToString("X2") & bData4.ToString("X2")
         BlockData(24) = "00000000"
         BlockData(25) = "00000000"
         BlockData(26) = "00000000"
@@ -540,17 +540,17 @@ Partial Public Class frmRWSetting
         ' Header block. The third byte is the low 8 bits of the sum of every byte in blocks 1 to
         ' 23. For example, a byte sum of &H1A3 gives "015CA300". Blocks 24 to 27 are not summed,
         ' so changing the block range or count here changes the checksum.
-        uid = 1
+        bData1 = 1
         For i = 1 To 23
             nSum = nSum + Convert.ToInt32(Mid(BlockData(i), 1, 2), 16)
             nSum = nSum + Convert.ToInt32(Mid(BlockData(i), 3, 2), 16)
             nSum = nSum + Convert.ToInt32(Mid(BlockData(i), 5, 2), 16)
             nSum = nSum + Convert.ToInt32(Mid(BlockData(i), 7, 2), 16)
         Next
-        nw = &H5C
-        fl = CType(nSum And &HFF, Byte)
-        mo = 0
-        BlockData(0) = uid.ToString("X2") & nw.ToString("X2") & fl.ToString("X2") & mo.ToString("X2")
+        bData2 = &H5C
+        bData3 = CType(nSum And &HFF, Byte)
+        bData4 = 0
+        BlockData(0) = bData1.ToString("X2") & bData2.ToString("X2") & bData3.ToString("X2") & bData4.ToString("X2")
         Return True
     End Function
 
