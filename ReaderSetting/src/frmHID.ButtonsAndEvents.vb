@@ -15,7 +15,7 @@ Partial Public Class frmHID
         Dim sCount As Integer = 0
         Dim sBlock As Byte
         Dim sWTCount As Byte
-        Dim snu As Integer
+        Dim j As Integer
         Dim i As Integer
         Dim uTagID As ULong
         Dim sOpt1 As Byte
@@ -60,7 +60,7 @@ Partial Public Class frmHID
 
         ' Detection is tried up to 20 times, 200 ms apart, adding one "■" per miss. DoEvents keeps
         ' the form painting during the wait.
-        For snu = 1 To 20
+        For j = 1 To 20
             If opt15693.Checked Then
                 sRet = AsiRw.Inventory(uTagID, TimeOutCount)
             Else
@@ -147,13 +147,13 @@ Partial Public Class frmHID
                         If sRet = 0 Then
                             ' Write the value and then compare read values, to match
                             ' Continue the loop
-                            For snu = 0 To 3
-                                If arrBlock_Data(snu) <> sReadData(snu) Then Exit For
+                            For j = 0 To 3
+                                If arrBlock_Data(j) <> sReadData(j) Then Exit For
                             Next
-                            ' The compare loop ends with snu at 4 only when all four bytes match.
-                            ' An earlier exit leaves snu at 3 or less, and code 7 marks the
+                            ' The compare loop ends with j at 4 only when all four bytes match.
+                            ' An earlier exit leaves j at 3 or less, and code 7 marks the
                             ' mismatch so this attempt counts as failed and the block is retried.
-                            If (snu <= 3) Then
+                            If (j <= 3) Then
                                 sRet = 7
                             End If
                         End If

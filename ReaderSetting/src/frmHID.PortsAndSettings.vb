@@ -198,11 +198,11 @@ Partial Public Class frmHID
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Dim ret, i, j As Integer
-        Dim i3(8) As Byte
-        Dim bbb(8) As Byte
+        Dim ret, i As Integer
+        Dim btUID(8) As Byte
+        Dim btUID_Crpt(8) As Byte
         Dim bFC(4) As Byte
-        Dim spb As String
+        Dim strUid As String
 
         m_Error = 0
         ' A zero UID means no tag has been captured yet. Inventory fills m_NowUID, and a failure
@@ -224,19 +224,19 @@ Partial Public Class frmHID
 
             ' X16 always yields 16 zero-padded hex digits, so the loop reads exactly 8 byte pairs,
             ' with the most significant byte first.
-            spb = m_NowUID.ToString("X16")
+            strUid = m_NowUID.ToString("X16")
             For i = 0 To 7
-                i3(i) = Convert.ToByte(Mid(spb, (i * 2) + 1, 2), 16)
+                btUID(i) = Convert.ToByte(Mid(strUid, (i * 2) + 1, 2), 16)
                 ' Each tag UID byte is inverted (XOR 0xFF) and then XORed with the same position
                 ' of m_Code. For example, UID byte 0x12 with an m_Code byte of 0x0F gives 0x12 xor
                 ' 0xFF = 0xED, then 0xED xor 0x0F = 0xE2.
-                bbb(i) = CByte(i3(i) Xor &HFF Xor m_Code(i))
+                btUID_Crpt(i) = CByte(btUID(i) Xor &HFF Xor m_Code(i))
             Next i
             ' Blocks 26 and 27 carry the transformed UID as two 8-digit hex strings: bytes 0-3 go
             ' in block 26 and bytes 4-7 in block 27. SaveSettings never stores them; only blocks
             ' 1-25 reach the INI file.
-            m_BlockData(26) = bbb(0).ToString("X2") & bbb(1).ToString("X2") & bbb(2).ToString("X2") & bbb(3).ToString("X2")
-            m_BlockData(27) = bbb(4).ToString("X2") & bbb(5).ToString("X2") & bbb(6).ToString("X2") & bbb(7).ToString("X2")
+            m_BlockData(26) = btUID_Crpt(0).ToString("X2") & btUID_Crpt(1).ToString("X2") & btUID_Crpt(2).ToString("X2") & btUID_Crpt(3).ToString("X2")
+            m_BlockData(27) = btUID_Crpt(4).ToString("X2") & btUID_Crpt(5).ToString("X2") & btUID_Crpt(6).ToString("X2") & btUID_Crpt(7).ToString("X2")
 
             m_RecCount = 0
 
@@ -301,10 +301,10 @@ Partial Public Class frmHID
                     ' one filled square per block. For example, i = 3 shows 3 filled and 25 empty
                     ' squares.
                     For i = 1 To 28
-                        Dim j2 As StringBuilder = New StringBuilder(str & "中...  ")
-                        j2.Append(New String("■"c, i))
-                        j2.Append(New String("□"c, 28 - i))
-                        txtMessage.Text = j2.ToString
+                        Dim strDisp As StringBuilder = New StringBuilder(str & "中...  ")
+                        strDisp.Append(New String("■"c, i))
+                        strDisp.Append(New String("□"c, 28 - i))
+                        txtMessage.Text = strDisp.ToString
                         txtMessage.Update()
 
                         m_RecCount = i - 1
@@ -449,7 +449,7 @@ Partial Public Class frmHID
     ''' </summary>
     Private Sub SaveSettings(ByVal BlockData As String(), Optional ByVal optPath As String = "")
 
-        Dim ApplicationPath, CurrentSection, CurrentLabel As String
+        Dim CurrentLabel As String
         Dim RetCode As Boolean = False
         Try
             For bc As Integer = 1 To 25
@@ -1064,8 +1064,6 @@ Partial Public Class frmHID
     End Sub
 
     Private Sub cmdRelease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRelease.Click
-
-        Dim ubts(8) As Byte
 
         Try
 

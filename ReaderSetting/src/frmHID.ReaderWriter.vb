@@ -850,17 +850,17 @@ Partial Public Class frmHID
 
 #Region "ブロックへの書き込み"
     Private Sub txtWriteData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtWriteData.TextChanged
-        Dim TmpB() As Byte
-        Dim TmpS As String
+        Dim binWriteCmdData() As Byte
+        Dim strWriteCmdData As String
         Dim i As Integer
         Dim j As Integer = 0
 
-        TmpS = txtWriteData.Text
+        strWriteCmdData = txtWriteData.Text
 
         ' 文字列→Shift_JISのbyte列への変換
-        TmpB = System.Text.Encoding.GetEncoding(932).GetBytes(TmpS)
+        binWriteCmdData = System.Text.Encoding.GetEncoding(932).GetBytes(strWriteCmdData)
 
-        Dim DataLength As Integer = TmpB.Length
+        Dim DataLength As Integer = binWriteCmdData.Length
 
         If DataLength > 32 Then
             txtMessage.Text = "32Byteを超えるデータは切り捨てます。現在の入力データサイズ：" & DataLength.ToString & "Byte"
@@ -879,8 +879,8 @@ Partial Public Class frmHID
                 For i = 0 To 3
                     ' Bytes past the text's end are padded with 00 so every block shows 8 hex
                     ' digits.
-                    If (j + i) < TmpB.Length Then
-                        TmpStr = TmpStr & TmpB(j + i).ToString("X2")
+                    If (j + i) < binWriteCmdData.Length Then
+                        TmpStr = TmpStr & binWriteCmdData(j + i).ToString("X2")
                     Else
                         TmpStr = TmpStr & "00"
                     End If

@@ -113,7 +113,7 @@ Partial Public Class frmHID
 
     Public Sub InitForm()
 
-        Dim Depver As Boolean = False
+        Dim bShowMainte As Boolean = False
 
         numCheckUID.Value = 0
         cmbUID.SelectedIndex = 0
@@ -134,17 +134,15 @@ Partial Public Class frmHID
 
         cmbCtrlA.SelectedIndex = 0
 
-        '' Deprecated version?
-
         If Environment.GetCommandLineArgs.Length > 1 Then
             ' Only "/AFX" as the first argument, in any case, keeps the maintenance tab at
             ' startup.
             If Environment.GetCommandLineArgs.GetValue(1).ToString().ToUpper = "/AFX" Then
-                Depver = True
+                bShowMainte = True
             End If
         End If
 
-        If Not Depver Then
+        If Not bShowMainte Then
             tabFunc.TabPages.Remove(tpMainte)
         End If
 
