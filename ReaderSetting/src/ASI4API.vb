@@ -610,7 +610,7 @@ Public Class ASI4API
     ''' Returns the data length of a valid reply, a negative AsiStatus on timeout, checksum error or
     ''' NAK, and 0 if an exception escapes. m_RecvLength is zeroed first and set only on success.
     ''' </summary>
-    Public Function RecvPacket(Optional ByVal dwTimeOut As Integer = 1000, _
+    Public Function RecvPacket(Optional ByVal dwTimeOut As Integer = DEFAULT_TIMEOUT, _
                                Optional ByVal nOptLength As Integer = 0) As Integer
 
 
@@ -848,7 +848,7 @@ Public Class ASI4API
 #Region "    ブザー"
     'ブザー鳴動/停止
     Public Function Buzzer(ByVal nVol As Integer, ByVal nBuzzer As Integer, _
-                            Optional ByVal unitAddress As Integer = 0) As Integer
+                            Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Try
             Dim btWriteData(1) As Byte '送信データ保存配列
@@ -876,7 +876,7 @@ Public Class ASI4API
 
 #Region "    バージョン情報取得"
     Public Function GetVersion(ByRef version As String, ByRef versionDate As String, _
-                               Optional ByVal unitAddress As Integer = 0) As Integer
+                               Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Try
 
@@ -952,7 +952,7 @@ Public Class ASI4API
     ''' </list>
     ''' </remarks>
     Public Function GetMode(ByRef mode As ModeType, ByRef modeFlag As ModeFlag, _
-                            Optional ByVal unitAddress As Integer = 0) As Integer
+                            Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
 
     End Function
@@ -971,7 +971,7 @@ Public Class ASI4API
     ''' </list>
     ''' </remarks>
     Public Function SetMode(ByVal mode As ModeType, Optional ByVal modeFlag As ModeFlag = ModeFlag.NORMAL_POWER,
-                            Optional ByVal unitAddress As Integer = 0) As Integer
+                            Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim btCmdBuff(6) As Byte
         Dim len As Integer = 0
@@ -998,7 +998,7 @@ Public Class ASI4API
 
 #Region "    インベントリー(UIDを取得する)"
 
-    Public Function Inventory(ByRef uid As ULong, Optional ByVal unitAddress As Integer = 0) As Integer
+    Public Function Inventory(ByRef uid As ULong, Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim btCmdSocket(12) As Byte
         Dim mLen = 0
@@ -1043,7 +1043,7 @@ Public Class ASI4API
 
 #Region "SetRFPower"
 
-    Public Function SetRFPower(powerOn As Boolean, Optional ByVal unitAddress As Integer = 0) As Integer
+    Public Function SetRFPower(powerOn As Boolean, Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim btCmdBuff(2) As Byte
         Dim len As Integer = 0
@@ -1078,7 +1078,7 @@ Public Class ASI4API
     '--------------------------------
     'ＩＯ制御
     '--------------------------------
-    Public Function IOControl(ByVal mode As IOMode, ByRef value As Byte, Optional ByVal unitAddress As Integer = 0) As Integer
+    Public Function IOControl(ByVal mode As IOMode, ByRef value As Byte, Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Try
             ' The two data bytes are the IOMode and the value.
@@ -1105,7 +1105,7 @@ Public Class ASI4API
 
     Public Function WriteSingleBlock(ByVal blockNum As Integer, ByVal WriteData() As Byte, _
                                      Optional ByVal uid As ULong = 0, _
-                                     Optional ByVal unitAddress As Integer = 0) As Integer
+                                     Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
 
         Dim btCmdSocket(16) As Byte
@@ -1156,7 +1156,7 @@ Public Class ASI4API
     Public Function ReadSingleBlock(ByVal blockNum As Byte, ByRef readBuffer As Byte(), _
                                     Optional ByVal uid As ULong = 0, _
                                     Optional ByVal optionFlag As OptionFlag = 0, _
-                                    Optional ByVal unitAddress As Integer = 0) As Integer
+                                    Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim btCmdSocket(12) As Byte
         Dim mLen = 0
@@ -1203,7 +1203,7 @@ Public Class ASI4API
     Public Function ReadMultiBlock(ByVal blockNum As Byte, ByVal count As Byte, ByRef readBuffer As Byte(), _
                                    Optional ByVal uid As ULong = 0, _
                                    Optional ByVal optionFlag As OptionFlag = 0, _
-                                   Optional ByVal unitAddress As Integer = 0) As Integer
+                                   Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim retSingle As Integer = 0
         Dim btCmdSocket(12) As Byte,
@@ -1316,7 +1316,7 @@ Public Class ASI4API
 
     Public Function WriteAFI(ByVal AFIValue As Byte, _
                              Optional ByVal uid As ULong = 0, _
-                             Optional ByVal unitAddress As Integer = 0) As Integer
+                             Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim btCmdSocket(16) As Byte
         Dim mLen = 0
@@ -1358,7 +1358,7 @@ Public Class ASI4API
 
     Public Function WriteDSFID(ByVal DSFIDValue As Byte, _
                                Optional ByVal uid As ULong = 0, _
-                               Optional ByVal unitAddress As Integer = 0) As Integer
+                               Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Dim btCmdSocket(16) As Byte
         Dim mLen = 0
@@ -1398,7 +1398,7 @@ Public Class ASI4API
 
 #Region "Inventory2"
 
-    Public Function Inventory2(ByRef uidCount As Byte, Optional ByVal unitAddress As Integer = 0) As Integer
+    Public Function Inventory2(ByRef uidCount As Byte, Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
 
         Try
 
@@ -1498,7 +1498,7 @@ Public Class ASI4API
                                  , Optional ByVal usSystemCode As UShort = &HFFFF _
                                  , Optional ByVal bytTypeBAFI As Byte = 0 _
                                  , Optional ByVal byt15693AFI As Byte = 0 _
-                                 , Optional ByVal nUnitAddress As Integer = 0 _
+                                 , Optional ByVal nUnitAddress As Integer = DEFAULT_UNITADDRESS _
                                  , Optional ByVal bStopRF As Boolean = True
                                  ) As Integer
 
@@ -1605,7 +1605,7 @@ Public Class ASI4API
                              , ByVal bytOption As Byte _
                              , ByRef bytData() As Byte _
                              , ByRef bytDataLen As Byte _
-                             , Optional ByVal nUnitAddress As Integer = 0 _
+                             , Optional ByVal nUnitAddress As Integer = DEFAULT_UNITADDRESS _
                               ) As Integer
 
         Dim nRtn As Integer
@@ -1640,7 +1640,7 @@ Public Class ASI4API
     ''' <remarks></remarks>
     Public Function TypeA_Write(ByVal bytBlockNo As Byte _
                               , ByVal bytData() As Byte _
-                              , Optional ByVal nUnitAddress As Integer = 0 _
+                              , Optional ByVal nUnitAddress As Integer = DEFAULT_UNITADDRESS _
                               ) As Integer
 
         Dim nDataSize As Byte = 16
@@ -1663,7 +1663,7 @@ Public Class ASI4API
 
     Public Function TypeA_Write4(ByVal bytBlockNo As Byte _
                               , ByVal bytData() As Byte _
-                              , Optional ByVal nUnitAddress As Integer = 0 _
+                              , Optional ByVal nUnitAddress As Integer = DEFAULT_UNITADDRESS _
                               ) As Integer
 
         Dim nDataSize As Byte = 4
@@ -1773,8 +1773,8 @@ Public Class ASI4API
 #Region "    本体情報取得"
 
 
-    Public Function GetModuleType(ByRef a_ModuleType As Short, Optional ByVal timeOut As Integer = 3000, _
-                                    Optional ByVal unitAddress As Integer = 0) As Integer
+    Public Function GetModuleType(ByRef a_ModuleType As Short, Optional ByVal timeOut As Integer = RESPONSE_TIMEOUT_DEFAULT, _
+                                    Optional ByVal unitAddress As Integer = DEFAULT_UNITADDRESS) As Integer
         a_ModuleType = AsiModel.UNKOWN
         If Not Me.ModeCheck(RWFunctionMode.COMMAND Or RWFunctionMode.INVENTORY) Then Return AsiStatus.STS_ILLIGAL_OPERATION
 
