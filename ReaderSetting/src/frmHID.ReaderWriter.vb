@@ -496,11 +496,7 @@ Partial Public Class frmHID
 #Region "INI file"
 
     Private Function READ_INI_FILE_INT(ByVal strSection As String, ByVal strKey As String, ByVal nDefault As Integer, Optional ByVal optPath As String = "") As Integer
-        Dim rtn As String = ""
-        Dim tmp As String = ""
-
-        tmp = nDefault.ToString
-        rtn = READ_INI_FILE(strSection, strKey, tmp, optPath)
+        Dim rtn As String = READ_INI_FILE(strSection, strKey, nDefault.ToString, optPath)
         ' An empty result, from an empty value or a failed read, returns -1 rather than nDefault.
         ' A missing key yields nDefault through the default string, and non-numeric text gives 0
         ' through Val.
