@@ -884,8 +884,7 @@ Public Class ASI4API
             Dim btReadData(2) As Byte '受信データ保存配列
             Dim btCmdReadData(5) As Byte
 
-            ' 144 is &H90, the Version subcommand in SubCmdCtl.
-            btWriteData(0) = 144
+            btWriteData(0) = SubCmdCtl.Version
             btWriteData(1) = 1
 
             If Not SendPacket(MainCmd.GetControl, CByte(unitAddress), 2, btWriteData) Then Return AsiStatus.STS_ERR
@@ -977,7 +976,7 @@ Public Class ASI4API
         Dim len As Integer = 0
 
         ' Seven data bytes are sent: subcommand 0, the mode, 0, the flag, then three zero bytes.
-        btCmdBuff(len) = &H0 : len += 1 'SubCmd, 
+        btCmdBuff(len) = SubCmdCtl.status : len += 1 'SubCmd, 
         btCmdBuff(len) = mode : len += 1 'MODE
         btCmdBuff(len) = &H0 : len += 1 'Type
         btCmdBuff(len) = CByte(modeFlag) : len += 1 '詳細は資料を確認
@@ -1005,7 +1004,7 @@ Public Class ASI4API
 
         Try
 
-            btCmdSocket(mLen) = &H1 : mLen += 1 '―'SubCmd
+            btCmdSocket(mLen) = SubCmd15693.Inventory : mLen += 1 '―'SubCmd
             btCmdSocket(mLen) = &H0 : mLen += 1 '応答のみタグ無し応答が返ってくるフラグ
 
             If Not SendPacket(MainCmd.ISO15693, CByte(unitAddress), mLen, btCmdSocket) Then Return AsiStatus.STS_ERR
@@ -1050,7 +1049,7 @@ Public Class ASI4API
 
         Try
             ' &H9E is the RFPower subcommand; the next byte is 1 for on and 0 for off.
-            btCmdBuff(len) = &H9E : len += 1
+            btCmdBuff(len) = SubCmdCtl.RFPower : len += 1
 
             If powerOn Then
                 btCmdBuff(len) = &H1 : len += 1
@@ -1117,7 +1116,7 @@ Public Class ASI4API
             ' The data is subcommand, block number, four data bytes, then a UID flag: 0 alone when
             ' uid is 0, otherwise 1 followed by 8 UID bytes, least significant first. uid 0
             ' therefore cannot address a tag.
-            btCmdSocket(mLen) = &H21 : mLen += 1
+            btCmdSocket(mLen) = SubCmd15693.WriteSingleBlock : mLen += 1
             btCmdSocket(mLen) = CByte(blockNum) : mLen += 1
             ' WriteData must hold at least 4 bytes, or the index throws and STS_ERR is returned;
             ' any bytes past the fourth are ignored.
@@ -1163,7 +1162,7 @@ Public Class ASI4API
 
         Try
 
-            btCmdSocket(mLen) = &H20 : mLen += 1 'SubCmd
+            btCmdSocket(mLen) = SubCmd15693.ReadSingleBlock : mLen += 1 'SubCmd
             btCmdSocket(mLen) = blockNum : mLen += 1 'BlockNum
             btCmdSocket(mLen) = CByte(optionFlag) : mLen += 1 'case &H1'UID_DIRECT: case &H2: 'UID_CURRENT: case &H10:ｾｷｭﾘﾃｨｯﾄがある場合とすべて
 
@@ -1214,7 +1213,7 @@ Public Class ASI4API
 
         Try
 
-            btCmdSocket(mLen) = &H23 : mLen += 1
+            btCmdSocket(mLen) = SubCmd15693.ReadMultiBlock : mLen += 1
             btCmdSocket(mLen) = blockNum : mLen += 1 'NUM
             btCmdSocket(mLen) = count : mLen += 1
             btCmdSocket(mLen) = CByte(optionFlag) : mLen += 1 'case &H1'UID_DIRECT: case &H2: 'UID_CURRENT: case &H10:ｾｷｭﾘﾃｨｯﾄがある場合とすべて
@@ -1325,7 +1324,7 @@ Public Class ASI4API
 
             ' Same layout as WriteSingleBlock: a UID flag of 0 when uid is 0, otherwise 1 and 8
             ' UID bytes, least significant first.
-            btCmdSocket(mLen) = &H27 : mLen += 1
+            btCmdSocket(mLen) = SubCmd15693.WriteAFI : mLen += 1
             btCmdSocket(mLen) = AFIValue : mLen += 1
 
             ' UID 出力
@@ -1366,7 +1365,7 @@ Public Class ASI4API
         Try
 
             ' Same UID layout as WriteAFI, with the DSFID value in place of the AFI.
-            btCmdSocket(mLen) = &H29 : mLen += 1
+            btCmdSocket(mLen) = SubCmd15693.WriteDSFID : mLen += 1
             btCmdSocket(mLen) = DSFIDValue : mLen += 1
 
             ' UID 出力 
@@ -1404,7 +1403,7 @@ Public Class ASI4API
 
             Dim btCmdSocket(1) As Byte
 
-            btCmdSocket(0) = &HF0
+            btCmdSocket(0) = SubCmd15693.Inventory2
 
             If Not SendPacket(MainCmd.ISO15693, CByte(unitAddress), 1, btCmdSocket) Then Return AsiStatus.STS_ERR
             ' This waits up to 8 seconds, the longest timeout in the class.
@@ -1442,7 +1441,7 @@ Public Class ASI4API
 
             Dim btCmdBuff(2) As Byte
 
-            btCmdBuff(0) = &H54
+            btCmdBuff(0) = SubCmdCtl.GetUIDs
             btCmdBuff(1) = startPos
             btCmdBuff(2) = count
 
