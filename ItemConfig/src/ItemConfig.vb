@@ -195,7 +195,7 @@ Public Class ItemConfig
         ' Bytes left after the start position, so a field never runs past the 112-byte record. For
         ' example, start 100 leaves at most 12 bytes. Lowering Maximum below the current byte
         ' count pulls that count down to the new maximum.
-        numReadBytes.Maximum = CType(112, Decimal) - Me.numReadPos.Value
+        numReadBytes.Maximum = 112 - Me.numReadPos.Value
         ChangePosProperty()
     End Sub
     Private Sub numReadBytes_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numReadBytes.ValueChanged

@@ -264,7 +264,7 @@ Partial Public Class frmRWSetting
             bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
             bData3 = Convert.ToByte(Mid(BlockData(i), 5, 2), 16)
             bData4 = Convert.ToByte(Mid(BlockData(i), 7, 2), 16)
-            numCheckUID.Value = CType(bData1, Decimal)
+            numCheckUID.Value = bData1
             If bData2 = 1 Then
                 chkNoSame.Checked = True
             Else
@@ -317,10 +317,10 @@ Partial Public Class frmRWSetting
                     cmbUID.SelectedIndex = 2
                 End If
             End If
-            numUIDPos.Value = CType(bData3, Decimal)
+            numUIDPos.Value = bData3
             ' With UID output off the length byte is 0, below the box's minimum.
             If bData4 < numUIDBytes.Minimum Then bData4 = CByte(numUIDBytes.Minimum)
-            numUIDBytes.Value = CType(bData4, Decimal)
+            numUIDBytes.Value = bData4
             i = i + 1
             bData1 = Convert.ToByte(Mid(BlockData(i), 1, 2), 16)
             bData2 = Convert.ToByte(Mid(BlockData(i), 3, 2), 16)
